@@ -19,6 +19,35 @@ Module GUI
     End Sub
 
     ''' <summary>
+    ''' Fills VIEW inside F with one row per engine (engine, Open button, text) for each selected term
+    ''' (button_choice 1) or each mixer entry (button_choice 2), and shows F over the Dig Search window.
+    ''' </summary>
+    Sub SET_DataGrid_View(L As ListBox.ObjectCollection,
+                          LS As ListBox.SelectedObjectCollection)
+        '
+        Dim items As IList = If(button_choice = 1, CType(LS, IList), L)
+
+        ' VIEW may be the one of the last call, so its columns are set up again.
+        Call VIEW.Columns.Clear()
+        Call VIEW.Columns.Add("Engine", "Engine")
+        Call VIEW.Columns.Add(_OPEN)
+        Call VIEW.Columns.Add("Search", "Search")
+        VIEW.Dock = DockStyle.Fill
+        VIEW.ReadOnly = True
+        VIEW.AllowUserToAddRows = False
+        '
+        For Each item In items
+            For Each engine As String In domain_search_engine
+                Call VIEW.Rows.Add(engine, "Open", item.ToString())
+            Next
+        Next
+
+        Call F.Controls.Add(VIEW)
+        Call F.ShowDialog(frm_Dig_Search)
+        '
+    End Sub
+
+    ''' <summary>
     ''' At 580 wide only the search and term lists show, since the term list ends at x = 520. At
     ''' 1047 all three fit.
     ''' </summary>
