@@ -8,13 +8,15 @@ Module GUI
 
     ''' <summary>
     ''' Runs when the results form closes, so the next OPEN_LIST gets a new form, grid and button
-    ''' column instead of the closed ones.
+    ''' column instead of the closed ones, each hooked once.
     ''' </summary>
     Sub RESET_DGV()
         '
         F = New Form
         VIEW = New DataGridView
         _OPEN = New DataGridViewButtonColumn
+        AddHandler VIEW.CellClick, AddressOf DATA_GET
+        AddHandler F.FormClosed, AddressOf RESET_DGV
         '
     End Sub
 

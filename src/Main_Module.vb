@@ -45,9 +45,8 @@ Module Main_Module
         '
         ' remise en état du formulaire de résultat de Recherche :
 
-        AddHandler VIEW.CellClick, AddressOf DATA_GET
+        Call RESET_DGV()
         AddHandler frm_Dig_Search.List_Search_Integrity.Click, AddressOf _RELOAD
-        AddHandler F.FormClosed, AddressOf RESET_DGV
 
         ' recupération du Thème sélectionné pour la recherche
         ' mise en var pour la manipulation de l'Interface Graphique Principale
@@ -225,6 +224,9 @@ Module Main_Module
     ' ----------------------------------------------------------------------------------------------------
     '
     Sub LOG(ByRef to_log As String)
+        '
+        Call IO.File.AppendAllText(IO.Path.Combine(Application.StartupPath, "LOG.txt"), String.Format("{0} {1}{2}", Now, to_log, Environment.NewLine))
+        '
     End Sub
     '
     ' -------------------------------------------------------------------------------------------------

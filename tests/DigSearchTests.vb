@@ -16,6 +16,7 @@ Public Class DigSearchTests
                                                    Assert.True(dig.List_Fuzzer.Visible)
                                                End Sub))
         Assert.True(Forms.frmMAIN.Visible)
+        Assert.EndsWith(" red apple pie", LoggedLines().Last())
     End Sub
 
     <Fact>

@@ -35,15 +35,6 @@ Module Helpers
     End Function
 
     ''' <summary>
-    ''' Clicks a list box as the mouse would: selects the entry, focuses the list, raises Click.
-    ''' </summary>
-    Sub ClickList(list As ListBox, index As Integer)
-        list.SelectedIndex = index
-        list.Focus()
-        list.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {EventArgs.Empty})
-    End Sub
-
-    ''' <summary>
     ''' Dig Search on the given keywords, from the main window; look runs while the Dig Search window is up.
     ''' </summary>
     Function DigSearch(keywords As String, Optional look As Action = Nothing) As Boolean
@@ -54,6 +45,61 @@ Module Helpers
 
     Function Items(list As ListBox) As String()
         Return list.Items.Cast(Of String)().ToArray()
+    End Function
+
+    ''' <summary>
+    ''' Clicks (or double-clicks) a list box as the mouse would: selects the entry, makes the list the
+    ''' form's active control, raises the event.
+    ''' </summary>
+    Sub ClickList(list As ListBox, index As Integer, Optional raise As String = "OnClick")
+        list.SelectedIndex = index
+        list.FindForm().ActiveControl = list
+        RaiseOn(list, raise, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>
+    ''' Clicks the Open button of a row of the results grid.
+    ''' </summary>
+    Sub ClickOpen(row As Integer)
+        Main_Module.VIEW.CurrentCell = Main_Module.VIEW.Rows(row).Cells(1)
+        RaiseOn(Main_Module.VIEW, "OnCellClick", New DataGridViewCellEventArgs(1, row))
+    End Sub
+
+    Private Sub RaiseOn(control As Control, raise As String, e As EventArgs)
+        control.GetType().GetMethod(raise, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {e})
+    End Sub
+
+    ''' <summary>
+    ''' Points the xdg-open stand-in (stubs/ is first on the PATH) at a new file.
+    ''' </summary>
+    Sub RecordPages()
+        Environment.SetEnvironmentVariable("XDG_OPEN_LOG", IO.Path.GetTempFileName())
+    End Sub
+
+    ''' <summary>
+    ''' The pages asked for since RecordPages, sorted: the stand-in runs apart, so this waits for the
+    ''' expected count, then a little more for any page too many.
+    ''' </summary>
+    Function PagesOpened(expected As Integer) As String()
+        Dim file As String = Environment.GetEnvironmentVariable("XDG_OPEN_LOG")
+        Dim until As Date = Now.AddSeconds(10)
+        Do While IO.File.ReadAllLines(file).Length < expected AndAlso Now < until
+            Threading.Thread.Sleep(50)
+        Loop
+        Threading.Thread.Sleep(500)
+        Return IO.File.ReadAllLines(file).OrderBy(Function(l) l).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' The search of the escaped text on every engine, sorted.
+    ''' </summary>
+    Function EveryEngine(escaped As String) As String()
+        Return domain_search_engine_query.Select(Function(q) "http://" & q & escaped).OrderBy(Function(l) l).ToArray()
+    End Function
+
+    Function LoggedLines() As String()
+        Dim file As String = IO.Path.Combine(Windows.Forms.Application.StartupPath, "LOG.txt")
+        Return If(IO.File.Exists(file), IO.File.ReadAllLines(file), {})
     End Function
 
 End Module
