@@ -8,6 +8,8 @@ Module Main_Module
     Public VIEW As New DataGridView
     Public _OPEN As New DataGridViewButtonColumn
     Public button_choice As Integer
+    ' One delegate for _RELOAD, so that PIPELINE_PROCESS can take off the one it added before.
+    Private RELOAD_CLICK As EventHandler = AddressOf _RELOAD
     '
     Public domain_search_engine_query() As String = {
                                                     "www.google.com/search?q=",
@@ -46,7 +48,8 @@ Module Main_Module
         ' remise en état du formulaire de résultat de Recherche :
 
         Call RESET_DGV()
-        AddHandler frm_Dig_Search.List_Search_Integrity.Click, AddressOf _RELOAD
+        RemoveHandler frm_Dig_Search.List_Search_Integrity.Click, RELOAD_CLICK
+        AddHandler frm_Dig_Search.List_Search_Integrity.Click, RELOAD_CLICK
 
         ' recupération du Thème sélectionné pour la recherche
         ' mise en var pour la manipulation de l'Interface Graphique Principale

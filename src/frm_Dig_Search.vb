@@ -68,10 +68,10 @@ Public Class frm_Dig_Search
 
     ''' <summary>
     ''' One handler serves all three lists, and ACTIVE_CELL tells them apart by which list holds
-    ''' focus. A single click on the search list also reaches _RELOAD through the handler added in
+    ''' focus. A single click on the search list reaches _RELOAD through the handler added in
     ''' PIPELINE_PROCESS.
     ''' </summary>
-    Private Sub List_Elements_Click(sender As Object, e As EventArgs) Handles List_Elements.DoubleClick, List_Fuzzer.DoubleClick, List_Search_Integrity.DoubleClick, List_Search_Integrity.Click
+    Private Sub List_Elements_Click(sender As Object, e As EventArgs) Handles List_Elements.DoubleClick, List_Fuzzer.DoubleClick, List_Search_Integrity.DoubleClick
         '
         ' ---------------------------------------------------------------------------------
         ACTIVE_CELL()

@@ -44,6 +44,13 @@ Public Class DigSearchTests
                                   Assert.Equal({"apple", "red"}, Items(dig.List_Elements))
                                   Assert.Equal({"red apple"}, Items(dig.List_Fuzzer))
                                   Assert.Equal("Mixer :  1", dig.Label3.Text)
+                                  ' After two Dig Searches, one click still rebuilds the lists once, as one _RELOAD does.
+                                  Dim redraws As Integer = 0
+                                  AddHandler dig.List_Elements.Invalidated, Sub() redraws += 1
+                                  _RELOAD()
+                                  Dim once As Integer = redraws
+                                  ClickList(dig.List_Search_Integrity, 0)
+                                  Assert.Equal(2 * once, redraws)
                               End Sub)
     End Sub
 
