@@ -29,8 +29,7 @@ Module GUI
         '
         Dim items As IList = If(button_choice = 1, CType(LS, IList), L)
 
-        ' VIEW may be the one of the last call, so its columns are set up again.
-        Call VIEW.Columns.Clear()
+        ' VIEW is a new grid: RESET_DGV runs in PIPELINE_PROCESS and when a results form closes.
         Call VIEW.Columns.Add("Engine", "Engine")
         Call VIEW.Columns.Add(_OPEN)
         Call VIEW.Columns.Add("Search", "Search")
