@@ -4,7 +4,6 @@ Module WEB_BROWSER
 
         Dim i As Integer = 0
         Dim p As New Process
-        Dim processes(1024) As Process
         Dim proto As String = "http://"
 
         ' Names and query prefixes are matched by index, so both arrays must keep the same order
@@ -38,25 +37,22 @@ Module WEB_BROWSER
         ' basic get et keywords
 
         Dim proto As String = "http://"
-        Dim n0de(1024) As Process
+        Dim processes(1024) As Process
 
-        ' Opens one browser search per query prefix, twelve in all, so only n0de(0) to n0de(11)
-        ' are filled.
+        ' Opens one browser search per query prefix, twelve in all, so only processes(0) to
+        ' processes(11) are filled.
         For i As Integer = 0 To domain_search_engine_query.Length - 1 Step 1
 
-            Dim _n0de As New Process
-            n0de(i) = _n0de
+            processes(i) = New Process
 
-            n0de(i).StartInfo.FileName = proto & domain_search_engine_query(i) & Uri.EscapeDataString(If(keywords, ""))
-            n0de(i).Start()
+            processes(i).StartInfo.FileName = proto & domain_search_engine_query(i) & Uri.EscapeDataString(If(keywords, ""))
+            processes(i).Start()
 
             Threading.Thread.Sleep(5)
             '
-            _n0de = Nothing
-            '
         Next
 
-        n0de = Nothing
+        processes = Nothing
     End Sub
 
     Sub open_url(url As String)
