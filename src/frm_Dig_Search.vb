@@ -60,7 +60,7 @@ Public Class frm_Dig_Search
         '
     End Sub
 
-    Private Sub frm_Dig_Search_GotFocus(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub frm_Dig_Search_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         '
         GC.Collect()
         '
@@ -71,7 +71,7 @@ Public Class frm_Dig_Search
     ''' focus. A single click on the search list reaches _RELOAD through the handler added in
     ''' PIPELINE_PROCESS.
     ''' </summary>
-    Private Sub List_Elements_Click(sender As Object, e As EventArgs) Handles List_Elements.DoubleClick, List_Fuzzer.DoubleClick, List_Search_Integrity.DoubleClick
+    Private Sub Lists_DoubleClick(sender As Object, e As EventArgs) Handles List_Elements.DoubleClick, List_Fuzzer.DoubleClick, List_Search_Integrity.DoubleClick
         '
         ' ---------------------------------------------------------------------------------
         ACTIVE_CELL()
