@@ -148,7 +148,7 @@ Module Main_Module
     '
     Sub ACTIVE_CELL()
         '
-        Dim string_e As String
+        Dim selected_entry As String
 
         ' ActiveControl is the list just clicked, so at most one of the three blocks runs.
         ' Clearing the other two lists leaves a selection in one list only, which the buttons then
@@ -167,8 +167,8 @@ Module Main_Module
             Call frm_Dig_Search.List_Fuzzer.ClearSelected()
             ' A double-click on a term or mixer entry searches it on every engine.
             If frm_Dig_Search.List_Elements.SelectedItem IsNot Nothing Then
-                string_e = frm_Dig_Search.List_Elements.SelectedItem.ToString()
-                Call FIRE_WEB_SEARCH_ENGINE(string_e)
+                selected_entry = frm_Dig_Search.List_Elements.SelectedItem.ToString()
+                Call FIRE_WEB_SEARCH_ENGINE(selected_entry)
             End If
             '
         End If
@@ -178,8 +178,8 @@ Module Main_Module
             Call frm_Dig_Search.List_Search_Integrity.ClearSelected()
             Call frm_Dig_Search.List_Elements.ClearSelected()
             If frm_Dig_Search.List_Fuzzer.SelectedItem IsNot Nothing Then
-                string_e = frm_Dig_Search.List_Fuzzer.SelectedItem.ToString()
-                Call FIRE_WEB_SEARCH_ENGINE(string_e)
+                selected_entry = frm_Dig_Search.List_Fuzzer.SelectedItem.ToString()
+                Call FIRE_WEB_SEARCH_ENGINE(selected_entry)
             End If
             '
         End If
@@ -268,19 +268,16 @@ Module Main_Module
     '
     Sub SANS_DOUBLONS(obj() As String, LIST As ListBox.ObjectCollection)
         '
-        Dim LISTES As ListBox.ObjectCollection = LIST
-
         ' -------------------------------------------------------
         LIST.Clear()
 
-        ' LISTES refers to the same collection as LIST, cleared above, so Contains checks only
-        ' what this loop has added. For example, {"a","b","a"} gives a, b. Nothing entries are
-        ' skipped.
+        ' LIST is cleared above, so Contains checks only what this loop has added. For example,
+        ' {"a","b","a"} gives a, b. Nothing entries are skipped.
         For i As Integer = 0 To obj.Length - 1
             '
             If obj(i) Is Nothing = False Then
                 '
-                If LISTES.Contains(obj(i)) = False Then
+                If LIST.Contains(obj(i)) = False Then
                     '
                     Call LIST.Add(obj(i))
                     '
@@ -289,8 +286,6 @@ Module Main_Module
             End If
             '
         Next
-
-        LISTES = Nothing
 
         ' --------------------------------------------------------
 
